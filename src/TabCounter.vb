@@ -26,9 +26,8 @@ Public Class TabCounter
         m_kernel.GetAppliactionLanguage(language)
         languagel = language.Split("-"c)
         lang = languagel(0)
-        ' The language must contain a hyphen, or this index fails. For example, "fr-FR" gives lang
-        ' "fr" and slang "FR".
-        slang = languagel(1)
+        ' For example, "fr-FR" gives lang "fr" and slang "FR"; "en" gives lang "en" and an empty slang.
+        slang = If(languagel.Length > 1, languagel(1), "")
 
         'Cet appel est requis par le Concepteur Windows Form.
         InitializeComponent()
