@@ -17,7 +17,7 @@ Namespace LMHypKernelWrp11
             language = m_language
         End Sub
 
-        Public Sub PushUndoModifyObject(ByVal obj As CLMObject, ByVal b As Boolean)
+        Public Overridable Sub PushUndoModifyObject(ByVal obj As CLMObject, ByVal b As Boolean)
             UndoSteps.Add(obj)
         End Sub
     End Class
